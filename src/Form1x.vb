@@ -15,8 +15,8 @@ Public Class Form1x
         Dim filename(5) As String
 
 
-        filename(0) = "FPT-ch.EXE"
-        filename(1) = "GCSH-ch.EXE"
+        filename(0) = "fpt-ch.exe"
+        filename(1) = "gcsh-ch.exe"
         filename(2) = "channelx.chm"
         filename(3) = "FCT1C.DAT"
         filename(4) = "BIWAKOC.DAT"

@@ -21,9 +21,10 @@ Public Class Formx
         MenuItem23.Visible = False
         MenuItem4.Visible = False
         MenuItem10.Visible = False
-        ' Fixed working folder: the settings file, the external programs and both help files are
-        ' all looked up beneath it.
+        ' Working folder, unless USERDIR names another: the settings file, the external programs and
+        ' both help files are all looked up beneath it.
         aa = "d:\user"
+        If Environ("USERDIR") <> "" Then aa = Environ("USERDIR")
         filename2 = aa
         ' When the folder is missing it is created and the copy window opens without blocking, so
         ' loading goes on with no settings file and the read below is skipped.
@@ -295,6 +296,7 @@ L1:
         Dim YY2(4) As Single
         Dim koumoku(11) As String
         Dim X(20), dammy(20) As Single
+        Dim g As Graphics   ' its own, so that a repaint leaves the g that Form31 draws with
         Dim pen1 As Pen = New Pen(Color.FromArgb(0, 255, 0), 2)
         Dim pen2 As Pen = New Pen(Color.FromArgb(0, 0, 255), 2)
         Dim myfont As Font = New Font("ＭＳ 明朝", 9)
