@@ -24,8 +24,8 @@ Public Class Form1x
 
         ' A failed copy jumps to ERR1; files copied before it stay, and later ones are skipped.
         On Error GoTo ERR1
-        ' Only the source folder is checked.
-        If TextBox1.Text = " " Or TextBox1.Text = "" Then
+        ' Both folders are checked.
+        If TextBox1.Text = " " Or TextBox1.Text = "" Or TextBox2.Text = " " Or TextBox2.Text = "" Then
             MsgBox("デイレクトリー参照エラーです。")
             Exit Sub
         End If

@@ -45,7 +45,9 @@ Public Class Form31
 
     End Sub
 
-    Private Sub Form31_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    ' Read once, when the window first shows; going to another window and back leaves the
+    ' animation playing.
+    Private Sub Form31_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
         Dim t2 As Single
         Dim d As Single
@@ -96,7 +98,7 @@ Public Class Form31
                 k1 = k1 + 1
                 If k1 > 50 Then
                     MsgBox("点数が50オーバ")
-                    Exit Sub
+                    GoTo 20
                 End If
                 For J = 1 To LL
 
@@ -114,7 +116,7 @@ Public Class Form31
 
                 If k > 100 Then
                     MsgBox("距離点数が100オーバ")
-                    Exit Sub
+                    GoTo 20
                 End If
 
                 X0(k) = x2(1) * MAGX
@@ -188,6 +190,8 @@ ERR1:
         Next
 
         TextBox1.Text = ti(LL1)
+        myPen2.Dispose()
+        myPen3.Dispose()
 
 
     End Sub
@@ -214,11 +218,11 @@ ERR1:
 
         Dim t1, t3
 
-        t1 = Timer1
+        t1 = DateAndTime.Timer
 
         While t3 < (t1 + dela)
 
-            t3 = Timer1
+            t3 = DateAndTime.Timer
 
         End While
 
@@ -253,6 +257,9 @@ ERR1:
             End If
 
         Next
+        myPen4.Dispose()
+        font1.Dispose()
+        sb.Dispose()
 
     End Sub
 
@@ -260,7 +267,7 @@ ERR1:
 
 
         LL1 = LL1 + 1
-        If LL1 = LLM Then Timer1.Enabled = False
+        If LL1 >= LLM Then Timer1.Enabled = False
         ' Static lines are redrawn each tick before the level bars paint over them.
         MEMORI()
         READDRAW()

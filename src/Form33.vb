@@ -158,6 +158,7 @@ Public Class Form33
             FileClose(14)
             fx.Show()
             Me.Dispose()
+            Exit Sub
 
         End Try
         Try
@@ -213,8 +214,8 @@ Public Class Form33
         b(5) = B1(5) & Val(TextBox5.Text)
         b(6) = B1(6) & Val(TextBox6.Text)
         b(7) = B1(7) + TextBox7.Text
-        ' TextBox8 is not read. Entry 8 is rewritten from the value loaded at startup.
-        b(8) = B1(8) + b(8)
+        ' TextBox8 is hidden, so entry 8 is rewritten as it was loaded at startup.
+        b(8) = B1(8) + TextBox8.Text
         b(9) = B1(9) + TextBox9.Text
         ' Output mode recreates the file, so all ten entries must be written on every save.
         FileOpen(14, aa + "\" + "environ.f14", OpenMode.Output)
@@ -235,8 +236,8 @@ Public Class Form33
             PrintLine(15, B2(J))
         Next J
         ' Field order must match the Input calls in the load, because this record is read back
-        ' field by field at the commas.
-        a = filename2 & "," & OOKISA & "," & ookisax & "," & ookisay & "," & ookisa1 & "," & L5 & "," & L6 & "," & L7
+        ' field by field at the commas; the folder is quoted, so a comma in it stays in it.
+        a = """" & filename2 & """," & OOKISA & "," & ookisax & "," & ookisay & "," & ookisa1 & "," & L5 & "," & L6 & "," & L7
         PrintLine(15, a)
         FileClose(15)
         MsgBox("環境設定ファイルを保存しました。")

@@ -58,8 +58,8 @@ Public Class Formx
 
     ''' <summary>
     ''' FILENAME1 is set equal to FILENAME, so the program gets the same path twice; the trailing
-    ''' switch (-HPG1 input, -HPG2 results, -HPG3 section) picks the drawing. Arguments are joined
-    ''' unquoted, so a path with a space splits into several arguments.
+    ''' switch (-HPG1 input, -HPG2 results, -HPG3 section) picks the drawing. Each path is quoted,
+    ''' so a path with a space stays one argument.
     ''' </summary>
     Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
         On Error GoTo L1
@@ -69,7 +69,7 @@ Public Class Formx
         With Process1.StartInfo
             .FileName = aa + "\gcsh-ch.exe"
             .WindowStyle = ProcessWindowStyle.Normal
-            .Arguments = FILENAME & " " & FILENAME1 & " -HPG1"
+            .Arguments = """" & FILENAME & """ """ & FILENAME1 & """ -HPG1"
         End With
         Process1.Start()
         Exit Sub
@@ -89,7 +89,7 @@ L1:
         With Process1.StartInfo
             .FileName = aa + "\gcsh-ch.exe"
             .WindowStyle = ProcessWindowStyle.Normal
-            .Arguments = FILENAME & " " & FILENAME1 & " -HPG2"
+            .Arguments = """" & FILENAME & """ """ & FILENAME1 & """ -HPG2"
         End With
         Process1.Start()
         Exit Sub
@@ -137,8 +137,8 @@ L1:
 
     Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
         Try
-            ' The path is passed unquoted, so a space in it splits the argument Notepad receives.
-            isu = Shell("notepad.EXE " & FILENAME, AppWinStyle.NormalFocus)
+            ' The path is quoted, so a space in it does not split the argument Notepad receives.
+            isu = Shell("notepad.EXE """ & FILENAME & """", AppWinStyle.NormalFocus)
         Catch ex As System.Exception
             MsgBox("ファイルがありません。")
         End Try
@@ -160,7 +160,7 @@ L1:
         With Process1.StartInfo
             .FileName = aa + "\fpt-ch.exe"
             .WindowStyle = ProcessWindowStyle.Normal
-            .Arguments = FILENAME
+            .Arguments = """" & FILENAME & """"
         End With
         Process1.Start()
         Exit Sub
@@ -192,7 +192,7 @@ L1:
         With Process1.StartInfo()
             .FileName = aa + "\gcsh.exe"
             .WindowStyle = ProcessWindowStyle.Normal
-            .Arguments = FILENAME & " - " & "-HPG4"
+            .Arguments = """" & FILENAME & """ - " & "-HPG4"
         End With
         Process1.Start()
 
@@ -202,7 +202,7 @@ L1:
         With Process1.StartInfo()
             .FileName = aa + "\gcsh.exe"
             .WindowStyle = ProcessWindowStyle.Normal
-            .Arguments = FILENAME & " - " & "-HPG4"
+            .Arguments = """" & FILENAME & """ - " & "-HPG4"
         End With
         Process1.Start()
     End Sub
@@ -215,6 +215,7 @@ L1:
                 ' missing file throws and is caught below.
                 .FileName = aa + "\channelx.chm"
                 .WindowStyle = ProcessWindowStyle.Normal
+                .Arguments = ""
             End With
             Process1.Start()
         Catch ex As System.Exception
@@ -249,7 +250,7 @@ L1:
             .WindowStyle = ProcessWindowStyle.Normal
             ' Argument 0 after the file name selects the pre-edit run of the calculator also
             ' started by the Run menu.
-            .Arguments = FILENAME & " 0"
+            .Arguments = """" & FILENAME & """ 0"
         End With
         Process1.Start()
         Exit Sub
@@ -275,7 +276,7 @@ L1:
         With Process1.StartInfo
             .FileName = aa + "\gcsh-ch.exe"
             .WindowStyle = ProcessWindowStyle.Normal
-            .Arguments = FILENAME & " " & FILENAME1 & " -HPG3"
+            .Arguments = """" & FILENAME & """ """ & FILENAME1 & """ -HPG3"
         End With
         Process1.Start()
         Exit Sub
@@ -425,9 +426,19 @@ L1:
         Input(1, filename2)
         Input(1, OOKISA)
         FileClose(1)
+        g.Dispose()
+        pen1.Dispose()
+        pen2.Dispose()
+        myfont.Dispose()
+        brush.Dispose()
         Exit Sub
 L1:
         FileClose(1)
+        g.Dispose()
+        pen1.Dispose()
+        pen2.Dispose()
+        myfont.Dispose()
+        brush.Dispose()
 
     End Sub
 

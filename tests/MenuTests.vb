@@ -42,31 +42,40 @@ Public Class MenuTests
         Assert.Equal({"fpt-ch.exe", "gcsh-ch.exe"}, Directory.GetFiles(target).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))
     End Sub
 
+    ' The programs get the data file as one argument, though its path holds a space.
+    Shared Function InFolderWithASpace(d As String, name As String) As String
+        Dim p = Path.Combine(d, "data 1", name)
+        MkDir(Path.GetDirectoryName(p))
+        FileCopy(Path.Combine(Prog, name), p)
+        Return p
+    End Function
+
     <Fact>
     Public Sub SolverAndDrawingMenusPassTheDataFile()
-        Dim d = Folder("fpt-ch.exe", "gcsh-ch.exe", "FCT1C.DAT")
+        Dim d = Folder("fpt-ch.exe", "gcsh-ch.exe")
         Dim f = Start()
-        Dim p = Path.Combine(d, "FCT1C.DAT")
+        Dim p = InFolderWithASpace(d, "FCT1C.DAT")
         Open(f, p)
         For Each m In {f.MenuItem8, f.MenuItem26, f.MenuItem11, f.MenuItem13}
             Assert.Empty(Run(AddressOf m.PerformClick))
         Next
-        Assert.Equal({$"fpt-ch.exe {p}", $"fpt-ch.exe {p} 0", $"gcsh-ch.exe {p} {p} -HPG2", $"gcsh-ch.exe {p} {p} -HPG3"}, Log(4))
+        Assert.Equal({$"fpt-ch.exe ""{p}""", $"fpt-ch.exe ""{p}"" ""0""", $"gcsh-ch.exe ""{p}"" ""{p}"" ""-HPG2""", $"gcsh-ch.exe ""{p}"" ""{p}"" ""-HPG3"""}, Log(4))
         File.Delete(Path.Combine(d, "fpt-ch.exe"))
         Assert.Equal({"計算の実行ができません。"}, Run(AddressOf f.MenuItem8.PerformClick))
     End Sub
 
     <Fact>
     Public Sub EditAndHelpStartNotepadAndTheHelpFile()
-        Dim d = Folder("notepad.EXE", "channelx.chm", "FCT1C.DAT")
+        Dim d = Folder("notepad.EXE", "channelx.chm")
         Dim path0 = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", d & ":" & path0)
         Try
             Dim f = Start()
-            Open(f, Path.Combine(d, "FCT1C.DAT"))
+            Dim p = InFolderWithASpace(d, "FCT1C.DAT")
+            Open(f, p)
             Assert.Empty(Run(AddressOf f.MenuItem5.PerformClick))
             Assert.Empty(Run(AddressOf f.MenuItem22.PerformClick))
-            Assert.Equal({"channelx.chm", "notepad.EXE " & Path.Combine(d, "FCT1C.DAT")}, Log(2))
+            Assert.Equal({"channelx.chm", $"notepad.EXE ""{p}"""}, Log(2))
             File.Delete(Path.Combine(d, "channelx.chm"))
             File.Delete(Path.Combine(d, "notepad.EXE"))
             Assert.Equal({d & "\channelx.chmがありません。"}, Run(AddressOf f.MenuItem22.PerformClick))
@@ -95,7 +104,7 @@ Public Class MenuTests
         Assert.Equal({"開水路流体解析の体験版", "環境設定ファイルを保存しました。"}, Run(AddressOf s.Button1.PerformClick))
         Assert.Equal({"   FONDIR=fonts", "     IBAK=7", "     ISUB=1", "     IGEN=2", "     IVAL=4", "     IHIG=5", "  PASSWOR=6", " PASSWORD= ", "         =a", "         =b"}, File.ReadAllLines("environ.f14"))
         Dim shipped = File.ReadAllLines(Path.Combine(Prog, "environ.f15"))
-        Assert.Equal(shipped.Take(11).Concat({"d:\user,1,1,1,1,0,0,9"}), File.ReadAllLines("environ.f15"))
+        Assert.Equal(shipped.Take(11).Concat({"""d:\user"",1,1,1,1,0,0,9"}), File.ReadAllLines("environ.f15"))
     End Sub
 
     <Fact>
@@ -118,7 +127,12 @@ Public Class MenuTests
         Dim a = Application.OpenForms.OfType(Of Form31).Single()
         f.Refresh()   ' the main window repaints under it, as the closing menu makes it do here
         Dim before = Shot(a.PictureBox1)
-        Run(AddressOf a.Button2.PerformClick, 1500)
+        ' Going to the main window and back while it plays does not stop it.
+        Run(Sub()
+                a.Button2.PerformClick()
+                f.Activate()
+                a.Activate()
+            End Sub, 1500)
         Assert.False(a.Timer1.Enabled)
         Assert.Equal("1.5", a.TextBox1.Text)
         Assert.True(Has(Shot(a.PictureBox1), New Rectangle(0, 0, 647, 439), Color.LightGreen))
@@ -126,9 +140,16 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Public Sub AnimationWithoutTmpF10Closes()
-        Folder()
+    Public Sub AnimationWithoutAStepStopsAndWithoutTmpF10Closes()
+        Dim d = Folder()
+        File.WriteAllLines(Path.Combine(d, "tmp.f10"), {"0,0,1020,80,HEAD", "0.5,2,100,40,100,0,E"})
         Dim f = Start()
+        Run(AddressOf f.MenuItem14.PerformClick)
+        Dim a = Application.OpenForms.OfType(Of Form31).Single()
+        Run(AddressOf a.Button2.PerformClick, 700)
+        Assert.False(a.Timer1.Enabled)
+        a.Dispose()
+        File.Delete(Path.Combine(d, "tmp.f10"))
         Assert.Equal({"結果表示の「３軸図とアニメ」実行後でなければ表示できません。"}, Run(AddressOf f.MenuItem14.PerformClick))
         Assert.Empty(Application.OpenForms.OfType(Of Form31))
     End Sub
