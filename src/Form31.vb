@@ -39,8 +39,8 @@ Public Class Form31
 
         Top = 0
         Left = 0
-        Width = 12000 * L61
-        Height = 9000 * L71
+        Width = 12000 * formscalex
+        Height = 9000 * formscaley
         Me.Text = "アニメーション"
 
     End Sub
@@ -59,7 +59,7 @@ Public Class Form31
         x2(1) = 14.5
         On Error GoTo ERR1
         ' A missing or short tmp.f10 goes to ERR1, which closes this form.
-        FileOpen(10, aa & "\tmp.f10", OpenMode.Input)
+        FileOpen(10, workdir & "\tmp.f10", OpenMode.Input)
 
         Input(10, t2)
         Input(10, LL)

@@ -7,8 +7,8 @@ Public Class Form33
     Dim B1(9), B2(10) As String
 
     Private Sub Form33_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Width = 9000 * L61
-        Me.Height = 6800 * L71
+        Me.Width = 9000 * formscalex
+        Me.Height = 6800 * formscaley
         Me.Left = 0
         Me.Top = 0
         Me.Text = "環境設定"
@@ -127,7 +127,7 @@ Public Class Form33
         Label11.Visible = False
         Button4.Visible = False
         Try
-            FileOpen(14, aa + "\" + "environ.f14", OpenMode.Input)
+            FileOpen(14, workdir + "\" + "environ.f14", OpenMode.Input)
             For J = 0 To 9
                 ' Input reads comma-delimited fields, so a value containing a comma would be split
                 ' and would shift every later setting.
@@ -162,7 +162,7 @@ Public Class Form33
 
         End Try
         Try
-            FileOpen(15, aa + "\" + "environ.f15", OpenMode.Input)
+            FileOpen(15, workdir + "\" + "environ.f15", OpenMode.Input)
             For J = 0 To 10
                 ' The first 11 lines of environ.f15 are held unchanged in B2 and written back as
                 ' they are on save. Only the record after them is edited here.
@@ -218,7 +218,7 @@ Public Class Form33
         b(8) = B1(8) + TextBox8.Text
         b(9) = B1(9) + TextBox9.Text
         ' Output mode recreates the file, so all ten entries must be written on every save.
-        FileOpen(14, aa + "\" + "environ.f14", OpenMode.Output)
+        FileOpen(14, workdir + "\" + "environ.f14", OpenMode.Output)
         For J = 0 To 9
             PrintLine(14, b(J))
         Next J
@@ -231,7 +231,7 @@ Public Class Form33
         L5 = Val(TextBox15.Text)
         L6 = Val(TextBox16.Text)
         L7 = Val(TextBox17.Text)
-        FileOpen(15, aa + "\" + "environ.f15", OpenMode.Output)
+        FileOpen(15, workdir + "\" + "environ.f15", OpenMode.Output)
         For J = 0 To 10
             PrintLine(15, B2(J))
         Next J
@@ -280,7 +280,7 @@ ERR1:
         Dim m As MsgBoxResult
         m = MsgBox(FILENAME1 & " を作成しますか", MsgBoxStyle.OkCancel, "確認")
         If m = MsgBoxResult.Ok Then
-            FileOpen(11, aa + "\" + "fptsamp.txt", OpenMode.Input)
+            FileOpen(11, workdir + "\" + "fptsamp.txt", OpenMode.Input)
             FileOpen(12, FILENAME1, OpenMode.Output)
             J = 0
             Do

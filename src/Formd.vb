@@ -1,5 +1,5 @@
 ''' <summary>
-''' Still figure of aa\tmp.f10, the drawing file that the result display writes: the static lines
+''' Still figure of workdir\tmp.f10, the drawing file that the result display writes: the static lines
 ''' and labels that Form31 animates the levels over. The E records are not drawn here.
 ''' </summary>
 Public Class Formd
@@ -30,7 +30,7 @@ Public Class Formd
 
         On Error GoTo ERR1
         ' Read as Form31 reads it, with the same scale and flip.
-        FileOpen(10, aa & "\tmp.f10", OpenMode.Input)
+        FileOpen(10, workdir & "\tmp.f10", OpenMode.Input)
 
         Input(10, t2)
         Input(10, LL)

@@ -1,16 +1,16 @@
 ''' <summary>
 ''' Main window. Holds the current data file in FILENAME and launches the external programs found
-''' under aa with it.
+''' under workdir with it.
 ''' </summary>
 Public Class Formx
 
     Private Sub Formx_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' 12000 * 0.06 gives a width of 720 and 9000 * 0.06 a height of 540 pixels; the two
         ' factors scale the size set below.
-        L61 = 0.06
-        L71 = 0.06
-        Width = 12000 * L61
-        Height = 9000 * L71
+        formscalex = 0.06
+        formscaley = 0.06
+        Width = 12000 * formscalex
+        Height = 9000 * formscaley
         Left = 0
         Top = 0
         fx = Me     ' 主フォームの定義
@@ -23,23 +23,23 @@ Public Class Formx
         MenuItem10.Visible = False
         ' Working folder, unless USERDIR names another: the settings file, the external programs and
         ' both help files are all looked up beneath it.
-        aa = "d:\user"
-        If Environ("USERDIR") <> "" Then aa = Environ("USERDIR")
-        filename2 = aa
+        workdir = "d:\user"
+        If Environ("USERDIR") <> "" Then workdir = Environ("USERDIR")
+        filename2 = workdir
         ' When the folder is missing it is created and the copy window opens without blocking, so
         ' loading goes on with no settings file and the read below is skipped.
-        If System.IO.Directory.Exists(aa) Then
+        If System.IO.Directory.Exists(workdir) Then
         Else
-            MkDir(aa)
+            MkDir(workdir)
             MsgBox("解凍先指定して、付属ファイルをコピーしてください。")
             Dim A As New Form1x
             A.Show()
         End If
         ' The first 11 lines go into B2 whole, then eight delimited values in fixed order;
-        ' whatever writes environ.f15 must keep this layout. filename2 keeps aa only when the file
+        ' whatever writes environ.f15 must keep this layout. filename2 keeps workdir only when the file
         ' is absent.
-        If System.IO.File.Exists(aa + "\environ.f15") Then
-            FileOpen(15, aa + "\environ.f15", OpenMode.Input)
+        If System.IO.File.Exists(workdir + "\environ.f15") Then
+            FileOpen(15, workdir + "\environ.f15", OpenMode.Input)
             For J = 0 To 10
                 B2(J) = LineInput(15)
             Next
@@ -67,7 +67,7 @@ Public Class Formx
         ' Process1 is shared by every launcher; each sets FileName, WindowStyle and Arguments
         ' before starting, and any field not set here keeps its last value.
         With Process1.StartInfo
-            .FileName = aa + "\gcsh-ch.exe"
+            .FileName = workdir + "\gcsh-ch.exe"
             .WindowStyle = ProcessWindowStyle.Normal
             .Arguments = """" & FILENAME & """ """ & FILENAME1 & """ -HPG1"
         End With
@@ -87,7 +87,7 @@ L1:
         On Error GoTo L1
         FILENAME1 = FILENAME
         With Process1.StartInfo
-            .FileName = aa + "\gcsh-ch.exe"
+            .FileName = workdir + "\gcsh-ch.exe"
             .WindowStyle = ProcessWindowStyle.Normal
             .Arguments = """" & FILENAME & """ """ & FILENAME1 & """ -HPG2"
         End With
@@ -158,7 +158,7 @@ L1:
         On Error GoTo L1
         FILENAME1 = FILENAME
         With Process1.StartInfo
-            .FileName = aa + "\fpt-ch.exe"
+            .FileName = workdir + "\fpt-ch.exe"
             .WindowStyle = ProcessWindowStyle.Normal
             .Arguments = """" & FILENAME & """"
         End With
@@ -190,7 +190,7 @@ L1:
     Private Sub MenuItem18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem18.Click
         'ポンプ性能表示
         With Process1.StartInfo()
-            .FileName = aa + "\gcsh.exe"
+            .FileName = workdir + "\gcsh.exe"
             .WindowStyle = ProcessWindowStyle.Normal
             .Arguments = """" & FILENAME & """ - " & "-HPG4"
         End With
@@ -200,7 +200,7 @@ L1:
     Private Sub MenuItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem19.Click
         '空気弁性能表示
         With Process1.StartInfo()
-            .FileName = aa + "\gcsh.exe"
+            .FileName = workdir + "\gcsh.exe"
             .WindowStyle = ProcessWindowStyle.Normal
             .Arguments = """" & FILENAME & """ - " & "-HPG4"
         End With
@@ -213,13 +213,13 @@ L1:
             With Process1.StartInfo
                 ' Starting a .chm relies on the shell opening it with its registered viewer; a
                 ' missing file throws and is caught below.
-                .FileName = aa + "\channelx.chm"
+                .FileName = workdir + "\channelx.chm"
                 .WindowStyle = ProcessWindowStyle.Normal
                 .Arguments = ""
             End With
             Process1.Start()
         Catch ex As System.Exception
-            MsgBox(aa + "\channelx.chmがありません。")
+            MsgBox(workdir + "\channelx.chmがありません。")
         End Try
 
 
@@ -228,7 +228,7 @@ L1:
     Private Sub MenuItem23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem23.Click
         '追加ヘルプ
         Try
-            isu = Shell("WINHLP32.EXE " & aa & "\fpt1.hlp", AppWinStyle.NormalFocus)
+            isu = Shell("WINHLP32.EXE " & workdir & "\fpt1.hlp", AppWinStyle.NormalFocus)
         Catch ex As System.Exception
             MsgBox("winhlp32.exeか追加ヘルプがありません。")
         End Try
@@ -246,7 +246,7 @@ L1:
     Private Sub MenuItem26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem26.Click
         On Error GoTo L1
         With Process1.StartInfo
-            .FileName = aa + "\fpt-ch.exe"
+            .FileName = workdir + "\fpt-ch.exe"
             .WindowStyle = ProcessWindowStyle.Normal
             ' Argument 0 after the file name selects the pre-edit run of the calculator also
             ' started by the Run menu.
@@ -274,7 +274,7 @@ L1:
         On Error GoTo L1
         FILENAME1 = FILENAME
         With Process1.StartInfo
-            .FileName = aa + "\gcsh-ch.exe"
+            .FileName = workdir + "\gcsh-ch.exe"
             .WindowStyle = ProcessWindowStyle.Normal
             .Arguments = """" & FILENAME & """ """ & FILENAME1 & """ -HPG3"
         End With
@@ -310,7 +310,7 @@ L1:
         ' Any read or draw error jumps to L1, which closes file 1; lines already drawn stay on
         ' screen.
         On Error GoTo L1
-        FileOpen(1, aa + "\environ.f15", OpenMode.Input)
+        FileOpen(1, workdir + "\environ.f15", OpenMode.Input)
         Input(1, dammy(1))
         For K = 1 To 7
             Input(1, X(K))

@@ -3,11 +3,11 @@
 ''' environ.f15 and the counters and graphics that the drawing code uses.
 ''' </summary>
 Public Module Module1
-    Public aa As String
+    Public workdir As String
     Public fx As Formx
     Public FILENAME, FILENAME1, filename2 As String
     Public B2(10) As String
-    Public L61, L71 As Single
+    Public formscalex, formscaley As Single
     Public OOKISA, ookisax, ookisay, ookisa1 As Single
     Public L5, L6, L7 As Single
     Public isu As Integer
