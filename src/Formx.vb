@@ -189,7 +189,7 @@ L1:
 
     Private Sub MenuItem18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem18.Click
         'ポンプ性能表示
-        With Process1.StartInfo()
+        With Process1.StartInfo
             .FileName = workdir + "\gcsh.exe"
             .WindowStyle = ProcessWindowStyle.Normal
             .Arguments = """" & FILENAME & """ - " & "-HPG4"
@@ -199,7 +199,7 @@ L1:
     End Sub
     Private Sub MenuItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem19.Click
         '空気弁性能表示
-        With Process1.StartInfo()
+        With Process1.StartInfo
             .FileName = workdir + "\gcsh.exe"
             .WindowStyle = ProcessWindowStyle.Normal
             .Arguments = """" & FILENAME & """ - " & "-HPG4"
@@ -291,59 +291,59 @@ L1:
     ''' </summary>
     Private Sub tokudraw()
         Dim d As Single
-        Dim x1, y1, x2, y2 As Single
-        Dim xmin1, ymin1, xmax1, ymax1 As Single
-        Dim Y(8) As Single
-        Dim YY2(4) As Single
+        Dim x1, y1, x2 As Single
+        Dim xscale, yscale, xorigin, yorigin As Single
+        Dim xend(8) As Single
+        Dim ytop(4) As Single
         Dim koumoku(11) As String
-        Dim X(20), dammy(20) As Single
+        Dim X(20), Y(20) As Single
         Dim g As Graphics   ' its own, so that a repaint leaves the g that Form31 draws with
         Dim pen1 As Pen = New Pen(Color.FromArgb(0, 255, 0), 2)
         Dim pen2 As Pen = New Pen(Color.FromArgb(0, 0, 255), 2)
         Dim myfont As Font = New Font("ＭＳ 明朝", 9)
         Dim brush As SolidBrush = New SolidBrush(Color.Magenta)
         g = CreateGraphics()
-        xmin1 = 4
-        ymin1 = 3.7
-        xmax1 = 272
-        ymax1 = 424
+        xscale = 4
+        yscale = 3.7
+        xorigin = 272
+        yorigin = 424
         ' Any read or draw error jumps to L1, which closes file 1; lines already drawn stay on
         ' screen.
         On Error GoTo L1
         FileOpen(1, workdir + "\environ.f15", OpenMode.Input)
-        Input(1, dammy(1))
+        Input(1, Y(1))
         For K = 1 To 7
             Input(1, X(K))
-            Input(1, Y(K))
+            Input(1, xend(K))
         Next
         ' One level, then start/end pairs: each pair draws a horizontal line at that level from X
-        ' to Y. The last segment uses the green pen, the rest blue.
-        d = ymax1 - dammy(1) * ymin1
+        ' to xend. The last segment uses the green pen, the rest blue.
+        d = yorigin - Y(1) * yscale
         y1 = d
         For K = 1 To 7
-            x1 = X(K) * xmin1 + xmax1
-            y2 = Y(K) * xmin1 + xmax1
+            x1 = X(K) * xscale + xorigin
+            x2 = xend(K) * xscale + xorigin
             If K = 7 Then
-                g.DrawLine(pen1, x1, d, y2, y1)
+                g.DrawLine(pen1, x1, d, x2, y1)
             Else
-                g.DrawLine(pen2, x1, d, y2, y1)
+                g.DrawLine(pen2, x1, d, x2, y1)
             End If
         Next
 
-        Input(1, dammy(1))
+        Input(1, Y(1))
         For K = 1 To 5
             Input(1, X(K))
-            Input(1, Y(K))
+            Input(1, xend(K))
         Next
-        d = ymax1 - dammy(1) * ymin1
+        d = yorigin - Y(1) * yscale
         y1 = d
         For K = 1 To 5
-            x1 = X(K) * xmin1 + xmax1
-            y2 = Y(K) * xmin1 + xmax1
+            x1 = X(K) * xscale + xorigin
+            x2 = xend(K) * xscale + xorigin
             If K = 5 Then
-                g.DrawLine(pen1, x1, d, y2, y1)
+                g.DrawLine(pen1, x1, d, x2, y1)
             Else
-                g.DrawLine(pen2, x1, d, y2, y1)
+                g.DrawLine(pen2, x1, d, x2, y1)
             End If
         Next
 
@@ -353,15 +353,15 @@ L1:
             Input(1, X(K))
         Next
         For I = 1 To 4
-            Input(1, dammy(I))
-            Input(1, YY2(I))
+            Input(1, Y(I))
+            Input(1, ytop(I))
         Next
         For K = 1 To 3
-            x1 = X(K) * xmin1 + xmax1
+            x1 = X(K) * xscale + xorigin
             x2 = x1
             For I = 1 To 4
-                d = ymax1 - dammy(I) * ymin1
-                y1 = ymax1 - YY2(I) * xmin1
+                d = yorigin - Y(I) * yscale
+                y1 = yorigin - ytop(I) * xscale
                 If I = 4 Then
                     g.DrawLine(pen1, x1, d, x2, y1)
                 Else
@@ -373,13 +373,13 @@ L1:
         ' Six free segments read as x1, y1, x2, y2; the fifth and sixth are green.
         For K = 1 To 6
             Input(1, X(1))
-            Input(1, dammy(1))
+            Input(1, Y(1))
             Input(1, X(2))
-            Input(1, dammy(2))
-            x1 = X(1) * xmin1 + xmax1
-            d = ymax1 - dammy(1) * ymin1
-            x2 = X(2) * xmin1 + xmax1
-            y1 = ymax1 - dammy(2) * ymin1
+            Input(1, Y(2))
+            x1 = X(1) * xscale + xorigin
+            d = yorigin - Y(1) * yscale
+            x2 = X(2) * xscale + xorigin
+            y1 = yorigin - Y(2) * yscale
             If K > 4 Then
                 g.DrawLine(pen1, x1, d, x2, y1)
             Else
@@ -391,9 +391,9 @@ L1:
         ' five that follow are all green.
         For K = 1 To 8
             Input(1, X(K))
-            Input(1, dammy(K))
-            x1 = X(K) * xmin1 + xmax1
-            d = ymax1 - dammy(K) * ymin1
+            Input(1, Y(K))
+            x1 = X(K) * xscale + xorigin
+            d = yorigin - Y(K) * yscale
             If K = 2 Or K = 4 Or K = 7 Then
                 g.DrawEllipse(pen1, x1 - 3, d - 3, 6, 6)
             Else
@@ -403,9 +403,9 @@ L1:
 
         For K = 1 To 5
             Input(1, X(K))
-            Input(1, dammy(K))
-            x1 = X(K) * xmin1 + xmax1
-            d = ymax1 - dammy(K) * ymin1
+            Input(1, Y(K))
+            x1 = X(K) * xscale + xorigin
+            d = yorigin - Y(K) * yscale
             g.DrawEllipse(pen1, x1 - 3, d - 3, 6, 6)
         Next
 
@@ -416,9 +416,9 @@ L1:
         Next
         For K = 1 To 11
             Input(1, X(K))
-            Input(1, dammy(K))
-            i1 = X(K) * xmin1 + xmax1
-            j1 = ymax1 - (dammy(K) + 4.0) * ymin1
+            Input(1, Y(K))
+            i1 = X(K) * xscale + xorigin
+            j1 = yorigin - (Y(K) + 4.0) * yscale
             g.DrawString(koumoku(K), myfont, brush, i1, j1)
         Next
         ' These reads overwrite filename2 and OOKISA on every paint, replacing the values set at
