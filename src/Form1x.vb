@@ -57,7 +57,7 @@ ERR1:
         Me.Dispose()
     End Sub
 
-    Private Sub Form1x_Load1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form1x_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Text = "付属ファイルコピー"
         Label1.Text = "コピー元デイレクトリー（解凍先ディレクトリー）"

@@ -67,7 +67,7 @@ Public Class Form31
         Input(10, dy)
         Input(10, C)
         ' The x span d fills 510 pixels and dy fills 336; d = 1020 gives 0.5 pixel per unit.
-        MAGX = 509.99999999999994 / d
+        MAGX = 510.0 / d
         MAGY = 336.0 / dy
         HEI = 52.5
         LENG = 73.95

@@ -37,7 +37,7 @@ Public Class Formd
         Input(10, d)
         Input(10, dy)
         Input(10, C)
-        MAGX = 509.99999999999994 / d
+        MAGX = 510.0 / d
         MAGY = 336.0 / dy
 
         k1 = 0

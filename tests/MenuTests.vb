@@ -1,6 +1,6 @@
 ''' <summary>
-''' The accessory files and the programs and windows that the menus start (issue: accessory files,
-''' stand-ins, settings screen, animation).
+''' The accessory files and the programs and windows that the menus start: the stand-ins, the settings
+''' screen and the animation.
 ''' </summary>
 Public Class MenuTests
     Inherits Ui

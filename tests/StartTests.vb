@@ -1,5 +1,5 @@
 ''' <summary>
-''' The start, the channel diagram and the ファイル menu's 開く and 終了 (issue: build and start).
+''' The start, the channel diagram and the ファイル menu's 開く and 終了.
 ''' </summary>
 Public Class StartTests
     Inherits Ui
